@@ -1,0 +1,3 @@
+Friend Class TransparentLabel
+    Inherits System.Windows.Forms.Label
+End Class
