@@ -1,0 +1,73 @@
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+''' <summary>
+''' Runs every test body on one thread with a message loop, since My.Forms default instances belong
+''' to the thread that made them, and answers the modal dialogs that the program opens.
+''' </summary>
+Module Ui
+    Private host As Control
+
+    Sub Run(ByVal body As Action)
+        If host Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim t As New Thread(Sub()
+                                    host = New Control()
+                                    Dim h As IntPtr = host.Handle
+                                    ready.Set()
+                                    Application.Run()
+                                End Sub)
+            t.IsBackground = True
+            t.SetApartmentState(ApartmentState.STA)
+            t.Start()
+            ready.WaitOne()
+        End If
+        Dim failure As Exception = Nothing
+        Dim done As IAsyncResult = host.BeginInvoke(Sub()
+                                                        Try
+                                                            body()
+                                                        Catch ex As Exception
+                                                            failure = ex
+                                                        End Try
+                                                    End Sub)
+        If Not done.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("the UI thread did not finish; a dialog may be waiting")
+        If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Waits, while the program runs, for the next shown form of type T and hands it to answer.
+    ''' </summary>
+    Sub Answer(Of T As Form)(ByVal answer As Action(Of T))
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If TypeOf f Is T AndAlso f.Visible Then
+                                           timer.Dispose()
+                                           answer(DirectCast(f, T))
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the message loop running for the given time, so timers tick and windows paint.
+    ''' </summary>
+    Sub Pump(ByVal milliseconds As Integer)
+        Dim until As Date = Now.AddMilliseconds(milliseconds)
+        Do While Now < until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+    End Sub
+
+    Function Field(ByVal name As String) As Object
+        Return GetType(FlashCard).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(My.Forms.FlashCard)
+    End Function
+
+    Function CallPrivate(ByVal name As String, ByVal ParamArray args As Object()) As Object
+        Return GetType(FlashCard).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(My.Forms.FlashCard, args)
+    End Function
+End Module
