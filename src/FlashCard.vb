@@ -246,7 +246,7 @@ Friend Class FlashCard
 		
 		' For example, "C:\x\Verbs.txt" gives fileN "Verbs.txt" and fileNN "Verbs". The cut
 		' assumes a four-character extension, as the *.txt filter gives.
-		fileN = Mid(fileP, InStrRev(fileP, "\", -1, CompareMethod.Binary) + 1)
+		fileN = Mid(fileP, InStrRev(Replace(fileP, "/", "\"), "\", -1, CompareMethod.Binary) + 1)
 		fileNN = Microsoft.VisualBasic.Left(fileN, Len(fileN) - 4)
 		
 		'Import vocabulary into a list
@@ -763,7 +763,7 @@ Out2:
                 ItemImage.SizeMode = PictureBoxSizeMode.AutoSize
 
                 'See Microsoft Article ID: 320914
-                ItemImage.Image = System.Drawing.Image.FromFile(TX3)
+                ItemImage.Image = System.Drawing.Image.FromFile(Replace(TX3, "\", IO.Path.DirectorySeparatorChar))
                 W = ItemImage.Width
                 H = ItemImage.Height
                 ' Scales by the larger ratio, keeping proportions. For example, 1346 × 273 gives
@@ -1257,6 +1257,12 @@ Out2:
         If KeyCode = System.Windows.Forms.Keys.OemQuestion Then
             FlipCard_Click(FlipCard, New System.EventArgs())
         End If
+        ' F1 opens the help file and topic that Load gave HelpProvider1. Showing it here, and
+        ' marking the key handled, does on every host what the provider itself does only on Windows.
+        If KeyCode = System.Windows.Forms.Keys.F1 Then
+            eventArgs.Handled = True
+            Help.ShowHelp(Me, HelpProvider1.HelpNamespace, HelpProvider1.GetHelpKeyword(Me))
+        End If
 
 	End Sub
 	
@@ -1305,8 +1311,9 @@ Out2:
         If QuitApp(0) = True Then End
     End Sub
     Private Sub mnuSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearch.Click
-        ' Raises F1, which the help provider set up in Load handles.
-        System.Windows.Forms.SendKeys.SendWait("{F1}")
+        ' Hands F1 to FlashCard_KeyDown, which answers it with the help file and topic set up in
+        ' Load. (Mono's SendKeys sends "{F1}" as the letter P.)
+        FlashCard_KeyDown(Me, New KeyEventArgs(Keys.F1))
     End Sub
 	
     Public Sub mnuPurchase_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPurchase.Click

@@ -36,13 +36,14 @@ Module Ui
     End Sub
 
     ''' <summary>
-    ''' Waits, while the program runs, for the next shown form of type T and hands it to answer.
+    ''' Waits, while the program runs, for the next shown form of type T (with the given title, if
+    ''' one is given) and hands it to answer.
     ''' </summary>
-    Sub Answer(Of T As Form)(ByVal answer As Action(Of T))
+    Sub Answer(Of T As Form)(ByVal answer As Action(Of T), Optional ByVal title As String = Nothing)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
-                                       If TypeOf f Is T AndAlso f.Visible Then
+                                       If TypeOf f Is T AndAlso f.Visible AndAlso (title Is Nothing OrElse f.Text = title) Then
                                            timer.Dispose()
                                            answer(DirectCast(f, T))
                                            Exit For
@@ -51,6 +52,25 @@ Module Ui
                                End Sub
         timer.Start()
     End Sub
+
+    ''' <summary>
+    ''' Answers the program's Open dialog with the given file.
+    ''' </summary>
+    Sub AnswerOpen(ByVal path As String)
+        Answer(Of Form)(Sub(f)
+                            Find(Of ComboBox)(f, Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                            Find(Of Button)(f, Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                        End Sub, "Please Select a File")
+    End Sub
+
+    Function Find(Of C As Control)(ByVal root As Control, ByVal test As Func(Of C, Boolean)) As C
+        For Each child As Control In root.Controls
+            If TypeOf child Is C AndAlso test(DirectCast(child, C)) Then Return DirectCast(child, C)
+            Dim found As C = Find(child, test)
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
 
     ''' <summary>
     ''' Keeps the message loop running for the given time, so timers tick and windows paint.
