@@ -616,7 +616,9 @@ Out2:
 			If M > 0 Then
 				N = InStr(M, T, ";")
 				P1 = Mid(T, M + 2, N - M - 2)
-				T = Microsoft.VisualBasic.Left(T, M - 1) & "{\u" & P1 & "}" & Mid(T, N + 1)
+				' The "?" is the stand-in character that \uc1 tells a reader to skip after \uN;
+				' without it, a reader may skip the first letter after the group instead.
+				T = Microsoft.VisualBasic.Left(T, M - 1) & "{\u" & P1 & "?}" & Mid(T, N + 1)
 			End If
 		Loop While M <> 0
 
@@ -849,6 +851,7 @@ Out2:
 
 		'Initialize caption to original font size
 		Dim S1 As Short
+		Dim textheight As Integer
 		D.Left = 48
 		D.Width = 664
 
@@ -894,15 +897,18 @@ Out2:
 		Do 
 			SizeTestlocal.Font = New System.Drawing.Font(SizeTestlocal.Font.Name, S1, SizeTestlocal.Font.Style)
             SizeTestlocal.Width = D.Width
+            ' The wrapped height at the box width, read this way because an AutoSize label under
+            ' Mono keeps the height of one line.
+            textheight = SizeTestlocal.GetPreferredSize(New System.Drawing.Size(D.Width, 0)).Height
 
-			If SizeTestlocal.Height > D.Height Then S1 = S1 - 1
-		Loop Until S1 <= minfontsize Or SizeTestlocal.Height <= D.Height
+			If textheight > D.Height Then S1 = S1 - 1
+		Loop Until S1 <= minfontsize Or textheight <= D.Height
 
         'Add blank row if text, while underlining etc processing, requires it
 		'No need to modify Top if text smaller than textbox height
-        If SizeTestlocal.Height < D.Height - S1 + 4 Then
-            D.Top = D.Top + (D.Height - SizeTestlocal.Height) / 2 - (S1 + 4) / 2
-            D.Height = SizeTestlocal.Height + S1 + 4 - 12 * (Math.Abs(lang) = 3) - 40 * (Math.Abs(lang) = 5) - 40 * (Math.Abs(lang) = 6) - 40 * (Math.Abs(lang) = 8)
+        If textheight < D.Height - S1 + 4 Then
+            D.Top = D.Top + (D.Height - textheight) / 2 - (S1 + 4) / 2
+            D.Height = textheight + S1 + 4 - 12 * (Math.Abs(lang) = 3) - 40 * (Math.Abs(lang) = 5) - 40 * (Math.Abs(lang) = 6) - 40 * (Math.Abs(lang) = 8)
         End If
 
         ' RTF font size is in half-points, so 55 points gives "\fs110 ".
