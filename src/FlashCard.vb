@@ -473,9 +473,10 @@ Friend Class FlashCard
 					item(i, k) = D(k)
 				Next k
 
+				' The front is line j - 2 and the back line j - 1.
 				For k = 1 To 2
 					If Len(item(i, k)) > 500 And width20 Then
-						FileError(CShort(j + k \ 4 - 2), 1)
+						FileError(CShort(j + k - 3), 1)
 						If usererr Then Exit For
 					End If
 				Next k
@@ -766,8 +767,9 @@ Out2:
 
                 'See Microsoft Article ID: 320914
                 ItemImage.Image = System.Drawing.Image.FromFile(Replace(TX3, "\", IO.Path.DirectorySeparatorChar))
-                W = ItemImage.Width
-                H = ItemImage.Height
+                ' The picture's own size, which AutoSize gives the box; Mono resizes the box only later.
+                W = ItemImage.Image.Width
+                H = ItemImage.Image.Height
                 ' Scales by the larger ratio, keeping proportions. For example, 1346 × 273 gives
                 ' ratio_w 2 and ratio_h 1, so the picture becomes 673 × 136 (136.5 rounds to
                 ' even).

@@ -8,6 +8,7 @@ Imports System.Threading
 ''' </summary>
 Module Ui
     Private host As Control
+    Private ReadOnly pending As New List(Of System.Windows.Forms.Timer)
 
     Sub Run(ByVal body As Action)
         If host Is Nothing Then
@@ -29,6 +30,8 @@ Module Ui
                                                             body()
                                                         Catch ex As Exception
                                                             failure = ex
+                                                        Finally
+                                                            Forget()
                                                         End Try
                                                     End Sub)
         If Not done.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException("the UI thread did not finish; a dialog may be waiting")
@@ -41,16 +44,28 @@ Module Ui
     ''' </summary>
     Sub Answer(Of T As Form)(ByVal answer As Action(Of T), Optional ByVal title As String = Nothing)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
+        pending.Add(timer)
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
                                        If TypeOf f Is T AndAlso f.Visible AndAlso (title Is Nothing OrElse f.Text = title) Then
                                            timer.Dispose()
+                                           pending.Remove(timer)
                                            answer(DirectCast(f, T))
                                            Exit For
                                        End If
                                    Next
                                End Sub
         timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Drops the answers that no dialog has taken.
+    ''' </summary>
+    Sub Forget()
+        For Each timer As System.Windows.Forms.Timer In pending
+            timer.Dispose()
+        Next
+        pending.Clear()
     End Sub
 
     ''' <summary>
@@ -81,6 +96,43 @@ Module Ui
             Application.DoEvents()
             Thread.Sleep(10)
         Loop
+    End Sub
+
+    ''' <summary>
+    ''' A new main window, with userstatus set as LicenceCheck sets it, shown as the program shows it.
+    ''' </summary>
+    Function Start(ByVal status As Short) As FlashCard
+        Flash.IsExiting = True
+        My.Forms.FlashCard = Nothing
+        Flash.IsExiting = False
+        Flash.userstatus = status
+        My.Forms.FlashCard.Show()
+        Return My.Forms.FlashCard
+    End Function
+
+    ''' <summary>
+    ''' Load File, with the Open dialog answered with the given file.
+    ''' </summary>
+    Sub LoadFile(ByVal path As String)
+        AnswerOpen(path)
+        My.Forms.FlashCard.FileLoad.PerformClick()
+    End Sub
+
+    Function Data(ByVal name As String) As String
+        Return IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", name)
+    End Function
+
+    ''' <summary>
+    ''' Writes a flash card file with the given lines into the temporary folder.
+    ''' </summary>
+    Function CardFile(ByVal name As String, ByVal ParamArray lines As String()) As String
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), name)
+        IO.File.WriteAllLines(path, lines)
+        Return path
+    End Function
+
+    Sub Key(ByVal k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(My.Forms.FlashCard, New Object() {New KeyEventArgs(k)})
     End Sub
 
     Function Field(ByVal name As String) As Object
