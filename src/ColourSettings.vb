@@ -30,6 +30,7 @@ Friend Class ColourSettings
     End Sub
 	
 	Private Sub ColSetClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ColSetClose.Click
-		Me.Hide()
+		' A result, not Hide, so that Mono enables the main form again.
+		Me.DialogResult = DialogResult.OK
 	End Sub
 End Class

@@ -3,15 +3,15 @@ Friend Class MessageQs
 	
 	''' <summary>
 	''' Each answer leaves its value in Flash.querychoice, which QuitApp reads as soon as the dialog
-	''' is hidden.
+	''' ends. A result ends it, as in MessageWq.
 	''' </summary>
 	Private Sub No_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles No.Click
 		Flash.querychoice = MsgBoxResult.No
-		Me.Hide()
+		Me.DialogResult = DialogResult.No
 	End Sub
 	
 	Private Sub Yes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Yes.Click
 		Flash.querychoice = MsgBoxResult.Yes
-		Me.Hide()
+		Me.DialogResult = DialogResult.Yes
 	End Sub
 End Class

@@ -6,14 +6,15 @@ Friend Class MessageWq
         ' Only No sets this shared flag; Yes leaves it unchanged, so callers can tell the answers
         ' apart.
         Flash.usererr = True
-		Me.Hide()
+		Me.DialogResult = DialogResult.No
 	End Sub
 	
 	
 	''' <summary>
-	''' Hides without closing, so the same form instance can be shown again.
+	''' Ends the dialog with a result, which leaves the form undisposed, so the same form instance
+	''' can be shown again; unlike Hide, a result also lets Mono enable the owner again.
 	''' </summary>
 	Private Sub Yes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Yes.Click
-		Me.Hide()
+		Me.DialogResult = DialogResult.Yes
 	End Sub
 End Class

@@ -4,9 +4,10 @@ Friend Class MessageWs
 	
 	
 	''' <summary>
-	''' Hides instead of closing, so the form object stays alive for reuse.
+	''' Ends the dialog with a result. A form shown by ShowDialog is then hidden, not disposed, so
+	''' the form object stays alive for reuse; unlike Hide, a result also lets Mono enable the owner again.
 	''' </summary>
 	Private Sub Cont_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ContBtn.Click
-		Me.Hide()
+		Me.DialogResult = DialogResult.OK
 	End Sub
 End Class

@@ -7,9 +7,9 @@ Friend Class Purchase
     ''' </summary>
     Private Sub Continue_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Continue_Renamed.Click
         Dim IsActive As Object = False 'DoEvents isactive might already be false
-        ' Hiding rather than closing leaves the form undisposed, so the same instance and its
-        ' labels can be shown again later.
-        Me.Hide() 'continue
+        ' Ending the dialog with a result leaves the form undisposed, so the same instance and its
+        ' labels can be shown again later; unlike Hide, it also lets Mono enable other forms again.
+        Me.DialogResult = DialogResult.OK 'continue
     End Sub
 
 

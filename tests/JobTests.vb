@@ -226,6 +226,7 @@ Public Class JobTests
                                                 End Sub)
                    fc.ColourSet.PerformClick()
                    Assert.False(My.Forms.ColourSettings.Visible)
+                   Assert.True(fc.Enabled)
                End Sub)
     End Sub
 
@@ -287,7 +288,7 @@ Public Class JobTests
                                                           End Sub
                    Ui.Answer(answerNo)
                    fc.mnuExit.PerformClick()
-                   Assert.True(fc.Visible)
+                   Assert.True(fc.Visible And fc.Enabled)
                    Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
                    Ui.Answer(answerNo)
                    Ui.CallPrivate("FlashCard_FormClosing", fc, closing)
