@@ -135,10 +135,6 @@ Module Ui
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(My.Forms.FlashCard, New Object() {New KeyEventArgs(k)})
     End Sub
 
-    Function Field(ByVal name As String) As Object
-        Return GetType(FlashCard).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(My.Forms.FlashCard)
-    End Function
-
     Function CallPrivate(ByVal name As String, ByVal ParamArray args As Object()) As Object
         Return GetType(FlashCard).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(My.Forms.FlashCard, args)
     End Function
