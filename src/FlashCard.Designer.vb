@@ -447,7 +447,7 @@
 		Me.TimeUp.Location = New System.Drawing.Point(218, 184)
 		Me.TimeUp.Name = "TimeUp"
 		Me.TimeUp.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.TimeUp.Size = New System.Drawing.Size(333, 81)
+		Me.TimeUp.Size = New System.Drawing.Size(333, 84)
 		Me.TimeUp.TabIndex = 21
 		Me.TimeUp.Text = "Time up!"
 		'

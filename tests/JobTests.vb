@@ -138,13 +138,24 @@ Public Class JobTests
                    Ui.Pump(1800)
                    Assert.False(fc.CardItem.Visible)
                    Assert.True(fc.Timer2.Enabled)
-                   Dim blinks As Integer = 0
+                   Dim blinks As Integer = 0, red As Integer = 0
                    Dim was As Boolean = fc.TimeUp.Visible
                    For n As Integer = 1 To 30
                        Ui.Pump(50)
                        If fc.TimeUp.Visible <> was Then blinks += 1 : was = fc.TimeUp.Visible
+                       If was And red = 0 Then
+                           Using shot As New Bitmap(fc.TimeUp.Width, fc.TimeUp.Height)
+                               fc.TimeUp.DrawToBitmap(shot, New Rectangle(Point.Empty, shot.Size))
+                               For x As Integer = 0 To shot.Width - 1
+                                   For y As Integer = 0 To shot.Height - 1
+                                       If shot.GetPixel(x, y).ToArgb() = Color.Red.ToArgb() Then red += 1
+                                   Next
+                               Next
+                           End Using
+                       End If
                    Next
                    Assert.True(blinks >= 2)
+                   Assert.True(red > 100, "the Time up! notice is not drawn")
                    fc.FlipCard.PerformClick()
                    Assert.False(fc.Timer1.Enabled Or fc.Timer2.Enabled Or fc.TimeUp.Visible)
                    Assert.True(fc.CardItem.Visible)
