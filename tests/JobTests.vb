@@ -4,7 +4,16 @@ Imports System.IO
 ''' One test for each job behind the licence gate, through the program's own forms.
 ''' </summary>
 Public Class JobTests
-    Private Shared ReadOnly Black As Integer = Color.Black.ToArgb()
+    ''' <summary>
+    ''' Counts the pixels of the given colour, looking at every stepth pixel across and down.
+    ''' </summary>
+    Private Shared Function Pixels(ByVal shot As Bitmap, ByVal colour As Color, ByVal stepSize As Integer) As Integer
+        For x As Integer = 0 To shot.Width - 1 Step stepSize
+            For y As Integer = 0 To shot.Height - 1 Step stepSize
+                If shot.GetPixel(x, y).ToArgb() = colour.ToArgb() Then Pixels += 1
+            Next
+        Next
+    End Function
 
     <Fact>
     Sub Job02_MainWindowShowsThePlaceholderCard()
@@ -146,11 +155,7 @@ Public Class JobTests
                        If was And red = 0 Then
                            Using shot As New Bitmap(fc.TimeUp.Width, fc.TimeUp.Height)
                                fc.TimeUp.DrawToBitmap(shot, New Rectangle(Point.Empty, shot.Size))
-                               For x As Integer = 0 To shot.Width - 1
-                                   For y As Integer = 0 To shot.Height - 1
-                                       If shot.GetPixel(x, y).ToArgb() = Color.Red.ToArgb() Then red += 1
-                                   Next
-                               Next
+                               red = Pixels(shot, Color.Red, 1)
                            End Using
                        End If
                    Next
@@ -325,13 +330,7 @@ Public Class JobTests
                            Using g As Graphics = Graphics.FromImage(shot)
                                g.CopyFromScreen(area.Location, Point.Empty, area.Size)
                            End Using
-                           Dim dark As Integer = 0
-                           For x As Integer = 0 To area.Width - 1 Step 2
-                               For y As Integer = 0 To area.Height - 1 Step 2
-                                   If shot.GetPixel(x, y).ToArgb() = Black Then dark += 1
-                               Next
-                           Next
-                           Assert.True(dark > 50, "the card text is not seen through the overlay")
+                           Assert.True(Pixels(shot, Color.Black, 2) > 50, "the card text is not seen through the overlay")
                        End Using
                    Next
                    Dim centre As Point = fc.CardFrame.PointToScreen(New Point(fc.CardItem.Left + fc.CardItem.Width \ 2, fc.CardItem.Top + fc.CardItem.Height \ 2))
