@@ -14,8 +14,7 @@ Friend Class ColourSettings
             ' Slots 0 to 3 are front fill, front border, back fill and back border, which matches
             ' the side offsets used below. The picked colour is stored in OLE form.
             Case 0, 1, 2, 3
-                ColorDialog1.ShowDialog()
-                colours(Index) = ColorTranslator.ToOle(ColorDialog1.Color)
+                If ColorDialog1.ShowDialog() = DialogResult.OK Then colours(Index) = ColorTranslator.ToOle(ColorDialog1.Color)
         End Select
         ' The offset is Abs(CInt(cardbackshow))*2. True converts to -1, so the back uses slots 2
         ' and 3; False uses 0 and 1. TimeUp always takes slot 0.

@@ -616,7 +616,11 @@ Out2:
 			M = InStr(T, "&#")
 			If M > 0 Then
 				N = InStr(M, T, ";")
+				' With no ";" after it, the "&#" and what follows stay as plain text.
+				If N = 0 Then Exit Do
 				P1 = Mid(T, M + 2, N - M - 2)
+				' \u takes 16 bits, so a character above 65535 is written as its two surrogate halves.
+				If Val(P1) > 65535 Then P1 = AscW(Char.ConvertFromUtf32(Val(P1))) & "?}{\u" & AscW(Char.ConvertFromUtf32(Val(P1)).Chars(1))
 				' The "?" is the stand-in character that \uc1 tells a reader to skip after \uN;
 				' without it, a reader may skip the first letter after the group instead.
 				T = Microsoft.VisualBasic.Left(T, M - 1) & "{\u" & P1 & "?}" & Mid(T, N + 1)

@@ -171,7 +171,8 @@ Public Class JobTests
     Sub Job10_MarkupIsRendered()
         Dim path As String = Ui.CardFile("Markup.txt", "* MELBEREN Flash Card File", "% GreekU-B",
                                          "0", "{b+}caf&#233;{b-}\{R}red|f5 mono", "back", "0",
-                                         "0", String.Join(" ", Enumerable.Repeat("a long card text", 25)), "back", "0")
+                                         "0", String.Join(" ", Enumerable.Repeat("a long card text", 25)), "back", "0",
+                                         "0", "&#77824; salt &# pepper", "back", "0")
         Ui.Run(Sub()
                    Dim fc As FlashCard = Ui.Start(1)
                    Ui.LoadFile(path)
@@ -190,6 +191,8 @@ Public Class JobTests
                    Assert.EndsWith("\f0 \fs110 ", Flash.itemrtf(0))
                    fc.NextCard.PerformClick()
                    Assert.Matches("\\f0 \\fs[2-9][0-9] $", Flash.itemrtf(0))
+                   fc.NextCard.PerformClick()
+                   Assert.Equal(Char.ConvertFromUtf32(&H13000) & " salt &# pepper", t.Text.Trim())
                End Sub)
     End Sub
 
@@ -229,17 +232,22 @@ Public Class JobTests
     Sub Job12_SetColoursRepaintsTheCardAtOnce()
         Ui.Run(Sub()
                    Dim fc As FlashCard = Ui.Start(1)
+                   Dim border As Color
                    Ui.Answer(Of ColourSettings)(Sub(cs)
                                                     cs.ColorDialog1.Color = Color.Navy
                                                     Ui.Answer(Of Form)(Sub(d) Ui.Find(Of Button)(d, Function(b) b.Text = "OK").PerformClick(), "Color")
                                                     cs._ColourSet_0.PerformClick()
                                                     Assert.Equal(Color.Navy.ToArgb(), fc.CardBack1.FillColor.ToArgb())
                                                     Assert.Equal(Color.Navy.ToArgb(), fc.CardItem.BackColor.ToArgb())
+                                                    Ui.Answer(Of Form)(Sub(d) Ui.Find(Of Button)(d, Function(b) b.Text = "Cancel").PerformClick(), "Color")
+                                                    cs._ColourSet_1.PerformClick()
+                                                    border = fc.CardBack1.BorderColor
                                                     cs._ColourSet_4.PerformClick()
                                                     Assert.Equal(Color.FromArgb(255, 255, 223).ToArgb(), fc.CardBack1.FillColor.ToArgb())
                                                     cs.ColSetClose.PerformClick()
                                                 End Sub)
                    fc.ColourSet.PerformClick()
+                   Assert.Equal(Color.Red.ToArgb(), border.ToArgb())
                    Assert.False(My.Forms.ColourSettings.Visible)
                    Assert.True(fc.Enabled)
                End Sub)
