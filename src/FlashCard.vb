@@ -666,7 +666,7 @@ Out2:
 	
 	''' <summary>
 	''' Shows card N, front when fb = 1 and back when fb = -1. Window redraw is locked while the
-	''' boxes are moved and resized, and unlocked at the end.
+	''' boxes are moved and resized, and unlocked at the end, even when the display fails.
 	''' </summary>
 	Private Sub DisplayCard(ByVal N As Short, ByVal fb As Short)
 		
@@ -683,6 +683,7 @@ Out2:
 		Dim ratio_h As Double
 		
         LockWindow(Me.Handle.ToInt32, True)
+        Try
 
         vertical = False
         ' Restores the default boxes, because a previous vertical or picture card may have moved
@@ -752,6 +753,7 @@ Out2:
                 M = "The picture " & vbCr & "'" & Mid(item(N, 1), 2) & "'" & vbCr & "must be present in the folder" & vbCr & "'" & fileNN & "'" & vbCr & "in the folder" & vbCr & "'Flash Card Pictures'."
                 MessageE.UserMInfo.Text = M
                 MessageE.ShowDialog(Me)
+                ItemImage.Image = Nothing
             Else
                 ' The fit box is 673 × 273 at (48, 88), or 387 × 387 at (191, 31) for the vertical
                 ' layout.
@@ -839,7 +841,9 @@ Out2:
 		
 		_CardNo_1.Text = Trim(Str(currentcardno))
 
+        Finally
         LockWindow(Me.Handle.ToInt32, False)
+        End Try
 		
 	End Sub
 
@@ -900,8 +904,11 @@ Out2:
 		
 		' For example, the item box is 278 high and starts at 55 points. If the text measures 300
 		' high it tries 54, 53 and so on, stopping at the first fit or at 18.
+		Dim oldFont As System.Drawing.Font
 		Do 
+			oldFont = SizeTestlocal.Font
 			SizeTestlocal.Font = New System.Drawing.Font(SizeTestlocal.Font.Name, S1, SizeTestlocal.Font.Style)
+			oldFont.Dispose()
             SizeTestlocal.Width = D.Width
             ' The wrapped height at the box width, read this way because an AutoSize label under
             ' Mono keeps the height of one line.
