@@ -293,9 +293,9 @@ Friend Class FlashCard
 	Private Sub ProcessVocab(ByVal vocArrLst As ArrayList)
 
 		Dim D(3) As String
-		Dim item1 As Boolean
-		Dim head1 As Boolean
-		Dim width20 As Boolean
+		Dim footerfound As Boolean
+		Dim headerfound As Boolean
+		Dim lengthcheck As Boolean
 		Dim h As Short
 		Dim i As Short
 		Dim j As Short
@@ -321,9 +321,9 @@ Friend Class FlashCard
 		hfin = 0
 		j = 0
 		
-		' While width20 is True, fronts and backs over 500 characters raise a warning. A "% 1"
+		' While lengthcheck is True, fronts and backs over 500 characters raise a warning. A "% 1"
 		' line turns it off.
-		width20 = True
+		lengthcheck = True
 		lang = 0
 		
 		'Check that file starts with magic code "MELBEREN Flash Card File"
@@ -389,7 +389,7 @@ Friend Class FlashCard
 				'Extract formatting commands
 				TX1 = Trim(Mid(TX1, 2))
 				' Only the exact text "1" passes both tests, since TX1 is already trimmed.
-				If Len(TX1) = 1 And Val(TX1) = 1 Then width20 = False
+				If Len(TX1) = 1 And Val(TX1) = 1 Then lengthcheck = False
 				' "-F" codes give a positive lang (front) and "-B" codes a negative one (back). A
 				' later command overrides an earlier one, and unknown commands are ignored.
 				If TX1 = "Greek-F" Then lang = 1
@@ -432,22 +432,22 @@ Friend Class FlashCard
 					D(k) = Trim(D(k))
 				Next k
 
-				head1 = False
-				item1 = False
+				headerfound = False
+				footerfound = False
 				For h = 1 To hfin
 					' The header number must match a header defined earlier in the file, or be "0"
 					' for none. Headers defined after the item do not count.
 					If D(0) = Trim(head(h, 0)) Then
-						head1 = True
+						headerfound = True
 						Exit For
 					End If
 				Next h
 
-				If D(0) = "0" Then head1 = True
-				If Not head1 Then
+				If D(0) = "0" Then headerfound = True
+				If Not headerfound Then
 					' After reading four lines, j is the 0-based index of the item's first line
 					' plus 4. So j - 3 is the 1-based number of the header-number line, while the
-					' unchanged j at 1095 is the 1-based number of the footer line.
+					' unchanged j below is the 1-based number of the footer line.
 					j = j - 3
 					FileError(j, 4)
 					GoTo Out2
@@ -455,12 +455,12 @@ Friend Class FlashCard
 
 				For h = 1 To hfin
 					If D(3) = Trim(head(h, 0)) Then
-						item1 = True
+						footerfound = True
 						Exit For
 					End If
 				Next h
-				If D(3) = "0" Then item1 = True
-				If Not item1 Then
+				If D(3) = "0" Then footerfound = True
+				If Not footerfound Then
 					FileError(j, 4)
 					GoTo Out2
 				End If
@@ -475,7 +475,7 @@ Friend Class FlashCard
 
 				' The front is line j - 2 and the back line j - 1.
 				For k = 1 To 2
-					If Len(item(i, k)) > 500 And width20 Then
+					If Len(item(i, k)) > 500 And lengthcheck Then
 						FileError(CShort(j + k - 3), 1)
 						If usererr Then Exit For
 					End If
@@ -678,7 +678,7 @@ Out2:
 		Dim L As Short
 		Dim T As Short
 		Dim longside As Short
-		Dim short_Renamed As Short
+		Dim shortside As Short
 		Dim ratio_w As Double
 		Dim ratio_h As Double
 		
@@ -758,12 +758,12 @@ Out2:
                 ' The fit box is 673 × 273 at (48, 88), or 387 × 387 at (191, 31) for the vertical
                 ' layout.
                 longside = 673
-                short_Renamed = 273
+                shortside = 273
                 L = 48
                 T = 88
                 If vertical Then
                     longside = 387
-                    short_Renamed = 387
+                    shortside = 387
                     L = 191
                     T = 31
                 End If
@@ -779,9 +779,9 @@ Out2:
                 ' Scales by the larger ratio, keeping proportions. For example, 1346 × 273 gives
                 ' ratio_w 2 and ratio_h 1, so the picture becomes 673 × 136 (136.5 rounds to
                 ' even).
-                If W > longside Or H > short_Renamed Then
+                If W > longside Or H > shortside Then
                     ratio_w = W / longside
-                    ratio_h = H / short_Renamed
+                    ratio_h = H / shortside
                     If ratio_w >= ratio_h Then
                         W = W / ratio_w
                         H = H / ratio_w
@@ -797,7 +797,7 @@ Out2:
                 ' Centres the picture in the box. For the example above, Left = 48 + 0 and Top =
                 ' 88 + 68.5, which becomes 156.
                 ItemImage.Left = L + (longside - W) / 2
-                ItemImage.Top = T + (short_Renamed - H) / 2
+                ItemImage.Top = T + (shortside - H) / 2
             End If
             ' CardItem is hidden even when the picture is missing, leaving the card face empty.
             ItemImage.Visible = True
@@ -856,8 +856,6 @@ Out2:
 		
 		'NB RichTextBox does not support word wrap when it is a label object
 		'Calcs are done twice because short captions must follow wrap and cent calcs
-        Dim SizeTestlocal As System.Windows.Forms.Label
-		SizeTestlocal = SizeTest
 
 		'Initialize caption to original font size
 		Dim S1 As Short
@@ -895,24 +893,24 @@ Out2:
 
 		S1 = origfontsize
 		' Measures the plain text, so RTF control words do not add to the measured size.
-		SizeTestlocal.Text = StripRTFcodes(content)
-		SizeTestlocal.AutoSize = True
+		SizeTest.Text = StripRTFcodes(content)
+		SizeTest.AutoSize = True
 		' A zero maximum height lets the AutoSize label wrap at the box width and grow only
 		' downward.
-		SizeTestlocal.MaximumSize = New System.Drawing.Size(D.Width, 0)
-		SizeTestlocal.Width = D.Width
+		SizeTest.MaximumSize = New System.Drawing.Size(D.Width, 0)
+		SizeTest.Width = D.Width
 		
 		' For example, the item box is 278 high and starts at 55 points. If the text measures 300
 		' high it tries 54, 53 and so on, stopping at the first fit or at 18.
 		Dim oldFont As System.Drawing.Font
 		Do 
-			oldFont = SizeTestlocal.Font
-			SizeTestlocal.Font = New System.Drawing.Font(SizeTestlocal.Font.Name, S1, SizeTestlocal.Font.Style)
+			oldFont = SizeTest.Font
+			SizeTest.Font = New System.Drawing.Font(SizeTest.Font.Name, S1, SizeTest.Font.Style)
 			oldFont.Dispose()
-            SizeTestlocal.Width = D.Width
+            SizeTest.Width = D.Width
             ' The wrapped height at the box width, read this way because an AutoSize label under
             ' Mono keeps the height of one line.
-            textheight = SizeTestlocal.GetPreferredSize(New System.Drawing.Size(D.Width, 0)).Height
+            textheight = SizeTest.GetPreferredSize(New System.Drawing.Size(D.Width, 0)).Height
 
 			If textheight > D.Height Then S1 = S1 - 1
 		Loop Until S1 <= minfontsize Or textheight <= D.Height
@@ -1226,7 +1224,7 @@ Out2:
 
     Private Sub TimerChoice_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _TimerChoice_0.CheckedChanged, _TimerChoice_1.CheckedChanged, _TimerChoice_2.CheckedChanged
 		'Timer options buttons are used to read in timer settings (Off, 5, or 10s)
-		'into variable osvar
+		'into timeopt
 		
 		If Not IsInitialized Then Exit Sub
 		
@@ -1235,12 +1233,9 @@ Out2:
         If eventSender.Checked Then
 
             Dim N As String
-            Dim osvar As Short
 
             N = CType(eventSender, System.Windows.Forms.Control).Name
-            osvar = CShort(Mid(N, InStrRev(N, "_") + 1))
-
-            timeopt = osvar
+            timeopt = CShort(Mid(N, InStrRev(N, "_") + 1))
             TimerFill.Top = TwipsToPixelsY(timerfilltop)
             TimerFill.Height = TwipsToPixelsY(CInt(5000))
             TimerFill.BackColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(255, Byte), CType(255, Byte))
@@ -1293,15 +1288,15 @@ Out2:
 	''' <summary>
 	''' 1440 twips per inch. For example, 5000 twips at 96 dpi gives 5000 × 96 / 1440 = 333 pixels.
 	''' </summary>
-	Private Function TwipsToPixelsX(ByVal intPixels As Integer) As Integer
+	Private Function TwipsToPixelsX(ByVal intTwips As Integer) As Integer
         Dim g As System.Drawing.Graphics = Me.CreateGraphics()
-        TwipsToPixelsX = intPixels * g.DpiX / 1440!
+        TwipsToPixelsX = intTwips * g.DpiX / 1440!
         g.Dispose()
 	End Function
 	
-    Private Function TwipsToPixelsY(ByVal intPixels As Integer) As Integer
+    Private Function TwipsToPixelsY(ByVal intTwips As Integer) As Integer
         Dim g As System.Drawing.Graphics = Me.CreateGraphics()
-        TwipsToPixelsY = intPixels * g.DpiY / 1440!
+        TwipsToPixelsY = intTwips * g.DpiY / 1440!
         g.Dispose()
 	End Function
 	
@@ -1309,15 +1304,15 @@ Out2:
     ''' Reverse conversion. For example, the bar's 215-pixel top at 96 dpi gives 215 / 96 × 1440 =
     ''' 3225 twips.
     ''' </summary>
-    Private Function PixelsToTwipsX(ByVal intTwips As Integer) As Integer
+    Private Function PixelsToTwipsX(ByVal intPixels As Integer) As Integer
         Dim g As System.Drawing.Graphics = Me.CreateGraphics()
-        PixelsToTwipsX = CInt(intTwips / g.DpiX * 1440!)
+        PixelsToTwipsX = CInt(intPixels / g.DpiX * 1440!)
         g.Dispose()
 	End Function
 
-    Private Function PixelsToTwipsY(ByVal intTwips As Integer) As Integer
+    Private Function PixelsToTwipsY(ByVal intPixels As Integer) As Integer
         Dim g As System.Drawing.Graphics = Me.CreateGraphics()
-        PixelsToTwipsY = CInt(intTwips / g.DpiY * 1440!)
+        PixelsToTwipsY = CInt(intPixels / g.DpiY * 1440!)
         g.Dispose()
     End Function
 
