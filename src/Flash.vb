@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 Module Flash
     Public usererr As Boolean
     Public userstatus As Short = -1
@@ -34,7 +33,7 @@ Module Flash
     ''' state used by a later parameterless Dir call.
     ''' </summary>
     Public Function FileExist(ByRef sFileName As String) As Boolean
-        Return CBool(VB.IIf(Dir(sFileName) <> "", True, False))
+        Return Dir(sFileName) <> ""
     End Function
     ''' <summary>
     ''' RGB packs red + green*256 + blue*65536, the layout FromOle expects, so these values need no
@@ -131,14 +130,12 @@ Module Flash
     ''' unregistered.
     ''' </summary>
     Public Function QuitApp(ByVal N As Short) As Boolean
-        Dim Form As System.Windows.Forms.Form
-        Form = FlashCard
         QuitApp = False
         MessageQs.UserMInfo.Text = "Do you really want to quit?"
         ' Releases any mouse capture held by a window on this thread, so the modal dialog receives
         ' the clicks.
         ReleaseCapture()
-        MessageQs.ShowDialog(Form)
+        MessageQs.ShowDialog(FlashCard)
         ' querychoice is read right after ShowDialog returns, so the dialog must set it before
         ' closing.
         If querychoice = 6 Then
@@ -193,14 +190,12 @@ Module Flash
     ''' CheckLicence.timelimitdate.
     ''' </summary>
     Public Sub About()
-        Dim F As Object
-        F = FlashCard
         messages(0) = "Flash Cards RTF ®"
         messages(1) = "Copyright © 24.02.07  J.T.Sample"
         AboutDetails._AboutInfo_0.Text = messages(0)
         AboutDetails._AboutInfo_1.Text = messages(1)
         AboutDetails._AboutInfo_2.Text = "Time limit for use :  " & CheckLicence.timelimitdate
-        AboutDetails.ShowDialog(F)
+        AboutDetails.ShowDialog(FlashCard)
     End Sub
     Public Sub Buy()
         Dim Lp As Short

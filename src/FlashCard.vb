@@ -159,9 +159,6 @@ Friend Class FlashCard
 		' 2 = 8.
 		MainFrame.Top = (Me.Height - MainFrame.Height) \ 2
 		
-		If Me.WindowState = System.Windows.Forms.FormWindowState.Minimized Or Me.WindowState = System.Windows.Forms.FormWindowState.Normal Then
-		End If
-		
 	End Sub
 	
 	Private Sub FlashCard_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -652,9 +649,7 @@ Out2:
 		If N = 4 Then TX11 = "The first and last lines of an item must be the number (an integer 1 or greater) of a header/footer line already defined or 0." & vbCr
 		
 		If N > 1 Then
-			Dim TX2 As String
-			TX2 = TX1 & TX11 & TX3
-			MessageE.UserMInfo.Text = TX2
+			MessageE.UserMInfo.Text = TX1 & TX11 & TX3
 			MessageE.ShowDialog(Me)
 			usererr = True
 		Else
@@ -1164,11 +1159,11 @@ Out2:
 		If timeleft >= 0 Then
 			'Change colour of timer fill according to timer fill time remaining
 			If timeleft > 3500 Then
-				TimerFill.BackColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(255, Byte), CType(0, Byte))
+				TimerFill.BackColor = System.Drawing.Color.FromArgb(0, 255, 0)
 			ElseIf timeleft > 1500 Then
-				TimerFill.BackColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(255, Byte), CType(0, Byte))
+				TimerFill.BackColor = System.Drawing.Color.FromArgb(255, 255, 0)
 			Else
-				TimerFill.BackColor = System.Drawing.Color.FromArgb(CType(255, Byte), CType(0, Byte), CType(0, Byte))
+				TimerFill.BackColor = System.Drawing.Color.FromArgb(255, 0, 0)
 			End If
 			TimerFill.Top = TwipsToPixelsY(CInt(timerfilltop - 2500 * (timeopt - 2) + 2500 * timeopt - timeleft / 2))
 			TimerFill.Height = TwipsToPixelsY(CInt(timeleft / 2))
@@ -1237,8 +1232,8 @@ Out2:
             N = CType(eventSender, System.Windows.Forms.Control).Name
             timeopt = CShort(Mid(N, InStrRev(N, "_") + 1))
             TimerFill.Top = TwipsToPixelsY(timerfilltop)
-            TimerFill.Height = TwipsToPixelsY(CInt(5000))
-            TimerFill.BackColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(255, Byte), CType(255, Byte))
+            TimerFill.Height = TwipsToPixelsY(5000)
+            TimerFill.BackColor = System.Drawing.Color.FromArgb(0, 255, 255)
             ' The bar is reset to full cyan, and hidden when the timer is off or the back is
             ' showing.
             If timeopt = 0 Or cardbackshow Then
@@ -1262,7 +1257,6 @@ Out2:
 	Private Sub FlashCard_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         ' Comma goes back, period goes forward and the question-mark key flips, with KeyPreview on
         ' so the form sees the keys first.
@@ -1282,7 +1276,7 @@ Out2:
 	
 	Private Function FileExist(ByVal sFileName As String) As Boolean
         ' Dir returns an empty string when nothing matches the name.
-        FileExist = IIf(Dir(sFileName) <> "", True, False)
+        FileExist = Dir(sFileName) <> ""
 	End Function
 
 	''' <summary>
