@@ -22,7 +22,7 @@ Module Flash
     ''' </summary>
     Public colours(8) As Integer '  user chosen colour settings
     Public cardbackshow As Boolean '   show if information being displayed is on card's front (F) or back (T)
-    Public querychoice As Short '  Response to user's periodic query as to whether to quit (6 indicates reply 'yes')
+    Public querychoice As Short '  Response to user's periodic query as to whether to quit (MsgBoxResult.Yes indicates reply 'yes')
     Public maxitems As Short '  Max. number of items processed
     Public Declare Function LockWindowUpdate Lib "user32" (ByVal hWnd As Integer) As Integer
     Public Declare Function AddFontResource Lib "Gdi32" Alias "AddFontResourceA" (ByVal LpfileName As String) As Integer
@@ -126,8 +126,8 @@ Module Flash
     End Sub
     Public IsExiting As Boolean = False
     ''' <summary>
-    ''' Returns True only when the dialog left querychoice at 6, and only in that case are the fonts
-    ''' unregistered.
+    ''' Returns True only when the dialog left querychoice at MsgBoxResult.Yes, and only in that case
+    ''' are the fonts unregistered.
     ''' </summary>
     Public Function QuitApp(ByVal N As Short) As Boolean
         QuitApp = False
@@ -138,7 +138,7 @@ Module Flash
         MessageQs.ShowDialog(FlashCard)
         ' querychoice is read right after ShowDialog returns, so the dialog must set it before
         ' closing.
-        If querychoice = 6 Then
+        If querychoice = MsgBoxResult.Yes Then
             QuitApp = True
             Dim Fname As String
             ' The paths must match those passed to AddFontResource in Initialize, one for one, for
@@ -200,12 +200,12 @@ Module Flash
     Public Sub Buy()
         Dim Lp As Short
         messages(0) = "The full version of 'Tally Flash Cards' is similar to the demo but permits use of " & _
-            "files of up to 5000 items each (examples included)." & Chr(13) & _
+            "files of up to 5000 items each (examples included)." & vbCr & _
             "Please contact me via my website, www.cards-demo.example, if you would like me to " & _
             "email you the additional files it requires in return for a small (UK £5) contribution to " & _
             "my operating costs via PayPal."
-        messages(1) = "For further information on Tally Flash Cards," & Chr(13) & _
-            "please see the 'Windows programs' page at" & Chr(13) & _
+        messages(1) = "For further information on Tally Flash Cards," & vbCr & _
+            "please see the 'Windows programs' page at" & vbCr & _
             "www.cards-demo.example."
         ' Controls(key) searches only the form's direct children, so labels _PurchaseInfo_0 to
         ' _PurchaseInfo_8 must all sit directly on Purchase, or the lookup gives Nothing and the
