@@ -17,7 +17,7 @@
 	'Required by the Windows Form Designer
 	Private components As System.ComponentModel.IContainer
 	Public ToolTip1 As System.Windows.Forms.ToolTip
-	Public WithEvents Continue_Renamed As System.Windows.Forms.Button
+	Public WithEvents ContBtn As System.Windows.Forms.Button
     Public WithEvents _PurchaseInfo_8 As Label
     Public WithEvents _PurchaseInfo_7 As Label
     Public WithEvents _PurchaseInfo_6 As Label
@@ -35,7 +35,7 @@
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Purchase))
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
-        Me.Continue_Renamed = New System.Windows.Forms.Button()
+        Me.ContBtn = New System.Windows.Forms.Button()
         Me._PurchaseInfo_8 = New System.Windows.Forms.Label()
         Me._PurchaseInfo_7 = New System.Windows.Forms.Label()
         Me._PurchaseInfo_6 = New System.Windows.Forms.Label()
@@ -48,19 +48,19 @@
         Me.PurchaseHeader = New System.Windows.Forms.Label()
         Me.SuspendLayout()
         '
-        'Continue_Renamed
+        'ContBtn
         '
-        Me.Continue_Renamed.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.Continue_Renamed.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Continue_Renamed.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Continue_Renamed.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Continue_Renamed.Location = New System.Drawing.Point(158, 468)
-        Me.Continue_Renamed.Name = "Continue_Renamed"
-        Me.Continue_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Continue_Renamed.Size = New System.Drawing.Size(131, 25)
-        Me.Continue_Renamed.TabIndex = 2
-        Me.Continue_Renamed.Text = "Click to Continue"
-        Me.Continue_Renamed.UseVisualStyleBackColor = False
+        Me.ContBtn.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ContBtn.Cursor = System.Windows.Forms.Cursors.Default
+        Me.ContBtn.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ContBtn.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ContBtn.Location = New System.Drawing.Point(158, 468)
+        Me.ContBtn.Name = "ContBtn"
+        Me.ContBtn.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.ContBtn.Size = New System.Drawing.Size(131, 25)
+        Me.ContBtn.TabIndex = 2
+        Me.ContBtn.Text = "Click to Continue"
+        Me.ContBtn.UseVisualStyleBackColor = False
         '
         '_PurchaseInfo_8
         '
@@ -208,7 +208,7 @@
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(449, 497)
-        Me.Controls.Add(Me.Continue_Renamed)
+        Me.Controls.Add(Me.ContBtn)
         Me.Controls.Add(Me._PurchaseInfo_8)
         Me.Controls.Add(Me._PurchaseInfo_7)
         Me.Controls.Add(Me._PurchaseInfo_6)

@@ -276,7 +276,7 @@ Public Class JobTests
         Ui.Run(Sub()
                    Ui.Answer(Of Purchase)(Sub(p)
                                               shown = p._PurchaseInfo_0.Text
-                                              p.Continue_Renamed.PerformClick()
+                                              p.ContBtn.PerformClick()
                                           End Sub)
                    Ui.Start(1).mnuPurchase.PerformClick()
                    Assert.False(My.Forms.Purchase.Visible)
